@@ -245,5 +245,30 @@ namespace FAENGINELib6
         [DispId(-552)]
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         public virtual extern void AboutBox();
+        
+        /// <summary>
+        /// The events of _DFAEngineEvents_Event; like the methods, the runtime provides them.
+        /// </summary>
+        public virtual extern event DfaEngineEndAccessTimeLogHandler EndAccessTimeLog;
+        
+        public virtual extern event DfaEngineValueChangedHandler ValueChanged;
+        
+        public virtual extern event DfaEngineErrorOccuredHandler ErrorOccured;
+        
+        public virtual extern event DfaEngineValueStateChangedHandler ValueStateChanged;
+        
+        public virtual extern event DfaEngineValueOverLimitHandler ValueOverLimit;
+        
+        public virtual extern event DfaEngineValueRapidChangedHandler ValueRapidChanged;
+        
+        public virtual extern event DfaEngineValueInitializeHandler ValueInitialize;
+        
+        public virtual extern event DfaEngineValueRefreshHandler ValueRefresh;
+        
+        public virtual extern event DfaEngineValueBitOnHandler ValueBitOn;
+        
+        public virtual extern event DfaEngineValueBitOffHandler ValueBitOff;
+        
+        public virtual extern event DfaEngineStateChangedHandler StateChanged;
     }
 }

@@ -294,6 +294,48 @@ namespace FAENGINELib6
     }
     
     /// <summary>
+    /// The coclass interface: callers write "new Eng()", and CoClass makes that create an EngClass.
+    /// </summary>
+    [ComImport()]
+    [Guid("E5A9CE33-AEC5-4D32-AB7F-E40B3D899CEE")]
+    [CoClass(typeof(EngClass))]
+    public interface Eng : IDfaEngine, _DFAEngineEvents_Event
+    {
+    }
+    
+    /// <summary>
+    /// The managed events of IDfaEngineEvents, one per event method; adding a handler goes through
+    /// _DFAEngineEvents_EventProvider, which connects a sink to the engine.
+    /// </summary>
+    [ComVisible(false)]
+    [ComEventInterface(typeof(IDfaEngineEvents), typeof(_DFAEngineEvents_EventProvider))]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
+    public interface _DFAEngineEvents_Event
+    {
+        event DfaEngineEndAccessTimeLogHandler EndAccessTimeLog;
+        
+        event DfaEngineValueChangedHandler ValueChanged;
+        
+        event DfaEngineErrorOccuredHandler ErrorOccured;
+        
+        event DfaEngineValueStateChangedHandler ValueStateChanged;
+        
+        event DfaEngineValueOverLimitHandler ValueOverLimit;
+        
+        event DfaEngineValueRapidChangedHandler ValueRapidChanged;
+        
+        event DfaEngineValueInitializeHandler ValueInitialize;
+        
+        event DfaEngineValueRefreshHandler ValueRefresh;
+        
+        event DfaEngineValueBitOnHandler ValueBitOn;
+        
+        event DfaEngineValueBitOffHandler ValueBitOff;
+        
+        event DfaEngineStateChangedHandler StateChanged;
+    }
+    
+    /// <summary>
     /// The delegates are marked ComVisible(false) because they are used only on the managed side.
     /// Each one's parameter list must match the event method of the same name, or binding a handler
     /// to the event will fail.
