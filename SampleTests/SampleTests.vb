@@ -70,16 +70,16 @@ Public Class SampleTests
     End Sub
 
     <Fact>
-    Public Sub Sample02_Read3ShowsF02T01OrTheError()
-        Using form = Start(New Sample02.Form1(), "U01.F01.T01=100", "U01.F02.T01=500")
+    Public Sub Sample02_Read3ShowsT03OrTheError()
+        Using form = Start(New Sample02.Form1(), "U01.F01.T01=100", "U01.F01.T03=300", "U01.F02.T01=500")
             CType(Box(form, "btnRead3"), Button).PerformClick()
-            Assert.Equal("500", Box(form, "txtRead3").Text)
+            Assert.Equal("300", Box(form, "txtRead3").Text)
             Assert.Equal("txtError", Box(form, "txtError").Text)
 
-            File.WriteAllLines(device, {"U01.F01.T01=100"})
+            File.WriteAllLines(device, {"U01.F01.T01=100", "U01.F02.T01=500"})
             CType(Box(form, "btnRead3"), Button).PerformClick()
-            Assert.Equal("500", Box(form, "txtRead3").Text)
-            Assert.Equal("1:Tag U01.F02.T01 is not in the device.", Box(form, "txtError").Text)
+            Assert.Equal("300", Box(form, "txtRead3").Text)
+            Assert.Equal("1:Tag U01.F01.T03 is not in the device.", Box(form, "txtError").Text)
         End Using
     End Sub
 

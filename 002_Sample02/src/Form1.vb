@@ -17,7 +17,7 @@ Public Class Form1
         Dim vntVal As Object = Nothing
         ' ReadVal returns whether the read succeeded and fills vntVal; when it fails, ErrCode and
         ' ErrMessage hold the engine's reason.
-        If AxEng1.ReadVal("U01.F02.T01", vntVal) Then
+        If AxEng1.ReadVal("U01.F01.T03", vntVal) Then
             txtRead3.Text = vntVal
         Else
             txtError.Text = AxEng1.ErrCode & ":" & AxEng1.ErrMessage
