@@ -8,13 +8,12 @@ namespace FAENGINELib6
     
     
     /// <summary>
-    /// TypeLibType 4112 is FDispatchable plus FHidden, and InterfaceType 2 is InterfaceIsIDispatch.
-    /// Every call below is therefore late-bound through IDispatch::Invoke and matched by DispId,
-    /// not by the order of the members.
+    /// A hidden dispinterface: every call below is late-bound through IDispatch::Invoke and matched
+    /// by DispId, not by the order of the members.
     /// </summary>
-    [TypeLibType(4112)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FHidden)]
     [Guid("E5A9CE33-AEC5-4D32-AB7F-E40B3D899CEE")]
-    [InterfaceType(2)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [ComImport()]
     public interface IDfaEngine
     {
