@@ -106,14 +106,13 @@ namespace FAENGINELib6
         }
         
         /// <summary>
-        /// The limit argument is forwarded as given, with no comparison against the value made
-        /// here.
+        /// The area argument is forwarded as given; nothing here reads it.
         /// </summary>
-        public void ValueOverLimit(string tag, object value, int limit)
+        public void ValueOverLimit(string tag, object value, int area)
         {
             if ((this.m_ValueOverLimitDelegate != null))
             {
-                this.m_ValueOverLimitDelegate(tag, value, limit);
+                this.m_ValueOverLimitDelegate(tag, value, area);
             }
         }
         
@@ -133,11 +132,11 @@ namespace FAENGINELib6
             }
         }
         
-        public void ValueRefresh(string tag, bool state)
+        public void ValueRefresh(string folderPath, bool result)
         {
             if ((this.m_ValueRefreshDelegate != null))
             {
-                this.m_ValueRefreshDelegate(tag, state);
+                this.m_ValueRefreshDelegate(folderPath, result);
             }
         }
         
